@@ -79,7 +79,7 @@ Public Class FrmCars
             lblcar.Text = carYear(idx) & " " & carManuf(idx) & " " & carName(idx) & vbCrLf
             lblcar.Text = lblcar.Text & Format(MSRP_low(idx), "Currency") & " - " & Format(MSRP_high(idx), "Currency")
 
-            picCar.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\" & carFileName(idx))
+            picCar.Image = Image.FromFile(System.IO.Path.Combine(System.IO.Directory.GetCurrentDirectory, carFileName(idx)))
         Catch ex As Exception
 
         End Try
