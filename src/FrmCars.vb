@@ -72,16 +72,17 @@ Public Class FrmCars
 
         Dim idx As Integer
         Try
-            ' With duplicate names the first match wins. No match gives -1, and the error that
-            ' follows is swallowed below.
-            idx = Array.IndexOf(carName, cboCar.SelectedItem)
+            ' Blank lines add no item to cboCar, so the chosen item is the SelectedIndex-th car read;
+            ' this keeps cars with the same name apart. An error is reported below.
+            idx = Enumerable.Range(0, carName.Length).Where(Function(i) carName(i) IsNot Nothing).ElementAt(cboCar.SelectedIndex)
 
             lblcar.Text = carYear(idx) & " " & carManuf(idx) & " " & carName(idx) & vbCrLf
             lblcar.Text = lblcar.Text & Format(MSRP_low(idx), "Currency") & " - " & Format(MSRP_high(idx), "Currency")
 
             picCar.Image = Image.FromFile(System.IO.Path.Combine(System.IO.Directory.GetCurrentDirectory, carFileName(idx)))
         Catch ex As Exception
-
+            picCar.Image = Nothing
+            MsgBox("Problem showing car.")
         End Try
 
     End Sub
